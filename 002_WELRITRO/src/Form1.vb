@@ -68,7 +68,7 @@ Partial Public Class Form1
     ''' Restores the saved board setup into Module1 and the option buttons, then applies it through
     ''' Button1 as the last step.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Module1.ComEL()
         '****************loading of DDR settings ***********************
@@ -82,36 +82,36 @@ Partial Public Class Form1
 
         ' Each pair first gets its default button. The checks below may then move it to the other
         ' button, so this order must stay or the saved values are overwritten.
-        RadioButton1.Select()
-        RadioButton5.Select()
-        RadioButton7.Select()
-        RadioButton11.Select()
-        RadioButton14.Select()
-        RadioButton17.Select()
-        RadioButton20.Select()
-        RadioButton23.Select()
-        RadioButton26.Select()
-        RadioButton29.Select()
+        RadioButton1.Checked = True
+        RadioButton5.Checked = True
+        RadioButton7.Checked = True
+        RadioButton11.Checked = True
+        RadioButton14.Checked = True
+        RadioButton17.Checked = True
+        RadioButton20.Checked = True
+        RadioButton23.Checked = True
+        RadioButton26.Checked = True
+        RadioButton29.Checked = True
         ' A pin whose ddr entry is 0 shows the second button of its pair; any other value keeps
         ' the default.
-        If Module1.ddr(0) = 0 Then RadioButton2.Select()
-        If Module1.ddr(1) = 0 Then RadioButton8.Select()
-        If Module1.ddr(2) = 0 Then RadioButton10.Select()
-        If Module1.ddr(3) = 0 Then RadioButton13.Select()
-        If Module1.ddr(4) = 0 Then RadioButton16.Select()
-        If Module1.ddr(5) = 0 Then RadioButton19.Select()
-        If Module1.ddr(6) = 0 Then RadioButton22.Select()
-        If Module1.ddr(7) = 0 Then RadioButton25.Select()
-        If Module1.ddr(8) = 0 Then RadioButton28.Select()
-        If Module1.ddr(9) = 0 Then RadioButton31.Select()
+        If Module1.ddr(0) = 0 Then RadioButton2.Checked = True
+        If Module1.ddr(1) = 0 Then RadioButton8.Checked = True
+        If Module1.ddr(2) = 0 Then RadioButton10.Checked = True
+        If Module1.ddr(3) = 0 Then RadioButton13.Checked = True
+        If Module1.ddr(4) = 0 Then RadioButton16.Checked = True
+        If Module1.ddr(5) = 0 Then RadioButton19.Checked = True
+        If Module1.ddr(6) = 0 Then RadioButton22.Checked = True
+        If Module1.ddr(7) = 0 Then RadioButton25.Checked = True
+        If Module1.ddr(8) = 0 Then RadioButton28.Checked = True
+        If Module1.ddr(9) = 0 Then RadioButton31.Checked = True
         ' An analog input is shown as on only when its AdcE entry is exactly 1.
-        If Module1.AdcE(0) = 1 Then RadioButton6.Select()
-        If Module1.AdcE(1) = 1 Then RadioButton15.Select()
-        If Module1.AdcE(2) = 1 Then RadioButton18.Select()
-        If Module1.AdcE(3) = 1 Then RadioButton21.Select()
-        If Module1.AdcE(4) = 1 Then RadioButton24.Select()
-        If Module1.AdcE(5) = 1 Then RadioButton27.Select()
-        If Module1.AdcE(6) = 1 Then RadioButton30.Select()
+        If Module1.AdcE(0) = 1 Then RadioButton6.Checked = True
+        If Module1.AdcE(1) = 1 Then RadioButton15.Checked = True
+        If Module1.AdcE(2) = 1 Then RadioButton18.Checked = True
+        If Module1.AdcE(3) = 1 Then RadioButton21.Checked = True
+        If Module1.AdcE(4) = 1 Then RadioButton24.Checked = True
+        If Module1.AdcE(5) = 1 Then RadioButton27.Checked = True
+        If Module1.AdcE(6) = 1 Then RadioButton30.Checked = True
         ' Any positive saved value counts as enabled. Zero or a negative value leaves these
         ' buttons as they already are.
         If Module1.Pwmen > 0 Then RadioButton4.Checked = True

@@ -40,7 +40,7 @@ Partial Class Form1teste
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
-        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowOnly
         Me.ClientSize = New System.Drawing.Size(1061, 735)
         Me.Controls.Add(Me.Button1)
         Me.DoubleBuffered = True
