@@ -11,17 +11,9 @@ Friend Module Board
     Friend BoardFile As String
 
     ''' <summary>
-    ''' Points the board stand-in and the settings at a new temporary folder; the board is plugged
-    ''' in when contents is given.
+    ''' What the last message box said.
     ''' </summary>
-    Friend Sub Plug(Optional contents As String = "")
-        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(folder)
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", folder)
-        BoardFile = Path.Combine(folder, "board.txt")
-        Environment.SetEnvironmentVariable("ELBOARD", BoardFile)
-        If contents IsNot Nothing Then File.WriteAllText(BoardFile, contents)
-    End Sub
+    Friend Message As String
 
     ''' <summary>
     ''' What the board file holds under key, Nothing when it holds no such line.
@@ -53,13 +45,21 @@ Friend Module Board
         closer.Start()
         action()
         closer.Dispose()
+        Message = text
         Return text
     End Function
 
     ''' <summary>
-    ''' Opens Form1 as the program does, with this setup saved, and gives back its message.
+    ''' Plugs in a board file with these contents (none when Nothing), in a folder that also takes
+    ''' the settings, and opens Form1 on it as the program does, with this setup saved.
     ''' </summary>
-    Friend Function Open(ByRef form As Form1, Optional ddr As Integer = 1023, Optional adce As Integer = 0, Optional pwm As Integer = 0, Optional icp As Integer = 0) As String
+    Friend Function Open(Optional contents As String = "", Optional ddr As Integer = 1023, Optional adce As Integer = 0, Optional pwm As Integer = 0, Optional icp As Integer = 0) As Form1
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", folder)
+        BoardFile = Path.Combine(folder, "board.txt")
+        Environment.SetEnvironmentVariable("ELBOARD", BoardFile)
+        If contents IsNot Nothing Then File.WriteAllText(BoardFile, contents)
         Dim settings As WELRITRO.My.MySettings = WELRITRO.My.MySettings.Default
         settings.DDRdec = ddr
         settings.AdcEdec = adce
@@ -67,11 +67,14 @@ Friend Module Board
         settings.Icpen = icp
         settings.Save()
         settings.Reload()
-        Dim opened As New Form1()
-        form = opened
-        Return Answer(AddressOf opened.Show)
+        Dim form As New Form1()
+        Answer(AddressOf form.Show)
+        Return form
     End Function
 
+    ''' <summary>
+    ''' One tick of Form1's Timer1.
+    ''' </summary>
     Friend Sub Tick(form As Form1)
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.Timer1, {EventArgs.Empty})
     End Sub

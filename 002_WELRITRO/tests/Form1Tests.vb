@@ -7,10 +7,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartPutsSavedSetupBack()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form, ddr:=1022, adce:=2, pwm:=3)
-        Using form
+        Using form As Form1 = Open(ddr:=1022, adce:=2, pwm:=3)
             Assert.True(form.RadioButton4.Checked)
             Assert.True(form.RadioButton15.Checked)
             Assert.Equal("1022", Sent("ddr"))
@@ -21,10 +18,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Button1SendsSavesAndLocks()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open()
             form.Button4.PerformClick()
             form.RadioButton8.Checked = True
             form.RadioButton15.Checked = True
@@ -42,10 +36,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub BoardMissingUntilButton2Reconnects()
-        Plug(Nothing)
-        Dim form As Form1 = Nothing
-        Assert.Equal("Não conectado!", Open(form))
-        Using form
+        Using form As Form1 = Open(Nothing)
+            Assert.Equal("Não conectado!", Message)
             form.CheckBox1.Checked = True
             Assert.False(IO.File.Exists(BoardFile))
 
@@ -57,10 +49,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Button4UnlocksAndStopsDisplayAndWrites()
-        Plug("in=1")
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open("in=1")
             form.Button4.PerformClick()
             form.CheckBox1.Checked = True
             form.TextBox12.Text = "-"
@@ -74,10 +63,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Timer1ShowsLevelsVoltagesAndCapture()
-        Plug("in=5" & vbLf & "adc1=2.5" & vbLf & "adc9=7" & vbLf & "icpduty=40" & vbLf & "icpfreq=1000")
-        Dim form As Form1 = Nothing
-        Open(form, icp:=3)
-        Using form
+        Using form As Form1 = Open("in=5" & vbLf & "adc1=2.5" & vbLf & "adc9=7" & vbLf & "icpduty=40" & vbLf & "icpfreq=1000", icp:=3)
             Tick(form)
 
             Assert.Equal("HIGH", form.TextBox12.Text)
@@ -92,10 +78,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub CheckBoxesSendOutputWord()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open()
             form.CheckBox1.Checked = True
             form.CheckBox10.Checked = True
 
@@ -105,10 +88,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Button3WritesEeprom()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open()
             form.TextBox22.Text = "7"
             form.TextBox23.Text = "8"
             form.TextBox24.Text = "9"
@@ -122,10 +102,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub KnobSendsDuty()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open()
             form.AxKnob1.Position = 300
 
             Assert.Equal("300", Sent("duty"))
@@ -135,10 +112,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub PwmModeTestPulseAndCaptureMode()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open()
             form.ComboBox3.SelectedIndex = 1
             Assert.Equal("2", Sent("pwm"))
 
@@ -154,10 +128,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub PwmAndCaptureExcludeEachOther()
-        Plug()
-        Dim form As Form1 = Nothing
-        Open(form)
-        Using form
+        Using form As Form1 = Open()
             form.Button4.PerformClick()
             form.RadioButton32.Checked = True
             Assert.False(form.RadioButton4.Enabled)
