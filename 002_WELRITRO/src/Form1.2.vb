@@ -236,9 +236,15 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
-        eeprom(0, 55, 3, TextBox22.Text)
-        eeprom(0, 55, 4, TextBox23.Text)
-        eeprom(0, 55, 5, TextBox24.Text)
+        ' A box that holds no whole number is reported, and neither it nor the boxes after it are
+        ' written.
+        Try
+            eeprom(0, 55, 3, TextBox22.Text)
+            eeprom(0, 55, 4, TextBox23.Text)
+            eeprom(0, 55, 5, TextBox24.Text)
+        Catch ex As InvalidCastException
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
@@ -524,13 +530,13 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' PWM and input capture cannot both be chosen. Choosing PWM disables the capture option and
-    ''' checks RadioButton29 instead.
+    ''' PWM and input capture cannot both be chosen. Choosing PWM disables the capture option and,
+    ''' when capture was chosen, checks RadioButton29 instead; pin 9 otherwise keeps its setting.
     ''' </summary>
     Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
         If RadioButton4.Checked = True Then
             RadioButton32.Enabled = False
-            RadioButton29.Checked = True
+            If RadioButton32.Checked = True Then RadioButton29.Checked = True
         Else
             RadioButton32.Enabled = True
         End If
@@ -538,12 +544,13 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Mirror of the rule above: choosing capture disables PWM and checks RadioButton1.
+    ''' Mirror of the rule above: choosing capture disables PWM and, when PWM was chosen, checks
+    ''' RadioButton1; pin 0 otherwise keeps its setting.
     ''' </summary>
     Private Sub RadioButton32_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton32.CheckedChanged
         If RadioButton32.Checked = True Then
             RadioButton4.Enabled = False
-            RadioButton1.Checked = True
+            If RadioButton4.Checked = True Then RadioButton1.Checked = True
         Else
             RadioButton4.Enabled = True
         End If

@@ -7,12 +7,19 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartPutsSavedSetupBack()
-        Using form As Form1 = Open(ddr:=1022, adce:=2, pwm:=3)
+        Using form As Form1 = Open(ddr:=510, adce:=2, pwm:=3)
             Assert.True(form.RadioButton4.Checked)
             Assert.True(form.RadioButton15.Checked)
-            Assert.Equal("1022", Sent("ddr"))
+            Assert.True(form.RadioButton31.Checked)
+            Assert.Equal("510", Sent("ddr"))
             Assert.Equal("2", Sent("adce"))
             Assert.Equal("3", Sent("pwm"))
+        End Using
+        ' Capture leaves pin 0 as it was saved.
+        Using form As Form1 = Open(ddr:=1022, icp:=3)
+            Assert.True(form.RadioButton32.Checked)
+            Assert.True(form.RadioButton2.Checked)
+            Assert.Equal("1022", Sent("ddr"))
         End Using
     End Sub
 
@@ -97,6 +104,10 @@ Public Class Form1Tests
             Assert.Equal("7", Sent("eeprom3"))
             Assert.Equal("8", Sent("eeprom4"))
             Assert.Equal("9", Sent("eeprom5"))
+
+            form.TextBox23.Text = ""
+            Assert.Contains("Integer", Answer(AddressOf form.Button3.PerformClick))
+            Assert.Equal("8", Sent("eeprom4"))
         End Using
     End Sub
 
