@@ -20,21 +20,21 @@ Public Class Form1teste
     ''' centre-axis ticks and the pending trace, if any.
     ''' </summary>
     Private Sub DrawGrid(ByVal g As Graphics)
-        Dim rect As New Rectangle(0, 0, 3 * 300, 4 * 360 \ 4)
+        Dim rect As New Rectangle(0, 0, 900, 360)
 
         g.FillRectangle(Brushes.Black, rect)
 
         ' i takes the values 0, 90, ... 810, so there are ten vertical lines. For i below 810, i \
         ' 2 gives horizontal lines at y = 0, 45, ... 360.
-        For i As Integer = 0 To 899 Step 3 * 30
-            If i < 3 * 270 Then
-                g.DrawLine(Pens.DimGray, 0, i \ 2 + 0, 900, i \ 2 + 0)
+        For i As Integer = 0 To 899 Step 90
+            If i < 810 Then
+                g.DrawLine(Pens.DimGray, 0, i \ 2, 900, i \ 2)
             End If
-            g.DrawLine(Pens.DimGray, i + 0, 0, i + 0, 360)
+            g.DrawLine(Pens.DimGray, i, 0, i, 360)
 
             ' Only the centre column (x = 450) gets ticks. (450 - 90) \ 2 = 180 is the centre row.
             ' Ticks are 9 px apart along it and longer at every 45 px.
-            If i = 3 * 150 Then
+            If i = 450 Then
                 For j As Integer = 0 To 899 Step 9
                     If Not (j Mod 45 = 0) Then
                         g.DrawLine(Pens.DimGray, j, (i - 90) \ 2 - 2, j, (i - 90) \ 2 + 2)
@@ -44,7 +44,7 @@ Public Class Form1teste
                             g.DrawLine(Pens.DimGray, i - 2, j \ 2, i + 2, j \ 2)
                         End If
                     Else
-                        g.DrawLine(Pens.DimGray, j, (i - 90) \ 2 - 4 + 0, j, (i - 90) \ 2 + 4 + 0)
+                        g.DrawLine(Pens.DimGray, j, (i - 90) \ 2 - 4, j, (i - 90) \ 2 + 4)
                         If j < 720 Then
                             g.DrawLine(Pens.DimGray, i - 4, j \ 2, i + 4, j \ 2)
                         End If
@@ -61,8 +61,7 @@ Public Class Form1teste
     End Sub
 
     Public Sub Form1_Paint(ByVal sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim g As Graphics = e.Graphics
-        DrawGrid(g)
+        DrawGrid(e.Graphics)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
