@@ -132,8 +132,7 @@ namespace AxAUDIOCONTROLS2Lib
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EvaluateAt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             // The control's result is returned as is, with no clamping or conversion.
-            float pVal = this.ocx.EvaluateAt(fX, nCurve);
-            return pVal;
+            return this.ocx.EvaluateAt(fX, nCurve);
         }
         
         public virtual void Reset(short nCurve)
@@ -164,8 +163,7 @@ namespace AxAUDIOCONTROLS2Lib
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetNumberOfPoints", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short numberOfPoints = this.ocx.GetNumberOfPoints(nCurve);
-            return numberOfPoints;
+            return this.ocx.GetNumberOfPoints(nCurve);
         }
         
         /// <summary>
@@ -176,8 +174,7 @@ namespace AxAUDIOCONTROLS2Lib
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddCurve", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short newCurve = this.ocx.AddCurve();
-            return newCurve;
+            return this.ocx.AddCurve();
         }
         
         /// <summary>
@@ -196,8 +193,7 @@ namespace AxAUDIOCONTROLS2Lib
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetNumberOfCurves", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short numCurves = this.ocx.GetNumberOfCurves();
-            return numCurves;
+            return this.ocx.GetNumberOfCurves();
         }
         
         /// <summary>
@@ -300,16 +296,14 @@ namespace AxAUDIOCONTROLS2Lib
         
         public virtual void CurveChanged()
         {
-            System.EventArgs e = new System.EventArgs();
             // sender is the AxCurveEdit, not the multicaster, so handlers can cast sender to the
             // wrapper they subscribed on.
-            parent.RaiseOnCurveChanged(parent, e);
+            parent.RaiseOnCurveChanged(parent, new System.EventArgs());
         }
         
         public virtual void CaptureReleased()
         {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnCaptureReleased(parent, e);
+            parent.RaiseOnCaptureReleased(parent, new System.EventArgs());
         }
     }
 
@@ -612,8 +606,7 @@ namespace AxAUDIOCONTROLS2Lib
         /// </summary>
         public virtual void PositionChanged(short nPosition)
         {
-            _DKnobEvents_PositionChangedEvent e = new _DKnobEvents_PositionChangedEvent(nPosition);
-            parent.RaiseOnPositionChanged(parent, e);
+            parent.RaiseOnPositionChanged(parent, new _DKnobEvents_PositionChangedEvent(nPosition));
         }
     }
 
@@ -898,8 +891,7 @@ namespace AxAUDIOCONTROLS2Lib
         /// </summary>
         public virtual void PositionChanged(short nPosition)
         {
-            _DLevelSliderEvents_PositionChangedEvent e = new _DLevelSliderEvents_PositionChangedEvent(nPosition);
-            parent.RaiseOnPositionChanged(parent, e);
+            parent.RaiseOnPositionChanged(parent, new _DLevelSliderEvents_PositionChangedEvent(nPosition));
         }
     }
 }
