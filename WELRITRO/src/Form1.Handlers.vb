@@ -218,8 +218,7 @@ Partial Public Class Form1
             TextBox10.BackColor = Color.Red
         End If
         ' A return value of 0 counts as success. Any other value is reported as not connected.
-        Dim returnconfig As Integer = config(0, 55, 0, newddr, newadce)
-        If returnconfig = 0 Then
+        If config(0, 55, 0, newddr, newadce) = 0 Then
             MsgBox("Configurações Salvas!")
         Else
             MsgBox("Não conectado!")
